@@ -1,0 +1,13 @@
+# Sourced by stubs/start.sh and tests/run.sh: builds the modem-line library (modemlines.c),
+# starts the cable (cable.sh) until the shell exits, and sets what Mono needs on this machine:
+# the library preloaded, the font mapping of fonts.conf, and no X input method (typing under
+# Xvfb crashed Mono inside Xutf8LookupString).
+stubs=$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)
+export GARTENEX_PORT=${GARTENEX_PORT:-/dev/ttyS90} GARTENEX_DEVICE=${GARTENEX_DEVICE:-/dev/ttyS91}
+mkdir -p "$stubs/obj"
+gcc -shared -fPIC -O2 -o "$stubs/obj/libmodemlines.so" "$stubs/modemlines.c" -ldl
+"$stubs/cable.sh" &
+cable=$!
+trap 'kill $cable 2>/dev/null' EXIT
+while [ ! -e "$GARTENEX_PORT" ] || [ ! -e "$GARTENEX_DEVICE" ]; do sleep 0.1; done
+export LD_PRELOAD="$stubs/obj/libmodemlines.so" FONTCONFIG_FILE="$stubs/fonts.conf" MONO_WINFORMS_XIM_STYLE=disabled
