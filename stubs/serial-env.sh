@@ -6,8 +6,9 @@ stubs=$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)
 export GARTENEX_PORT=${GARTENEX_PORT:-/dev/ttyS90} GARTENEX_DEVICE=${GARTENEX_DEVICE:-/dev/ttyS91}
 mkdir -p "$stubs/obj"
 gcc -shared -fPIC -O2 -o "$stubs/obj/libmodemlines.so" "$stubs/modemlines.c" -ldl
+for end in "$GARTENEX_PORT" "$GARTENEX_DEVICE"; do [ -L "$end" ] && rm -f "$end"; done
 "$stubs/cable.sh" &
 cable=$!
-trap 'kill $cable 2>/dev/null' EXIT
+trap 'status=$?; kill $cable 2>/dev/null; wait $cable || true; exit $status' EXIT
 while [ ! -e "$GARTENEX_PORT" ] || [ ! -e "$GARTENEX_DEVICE" ]; do sleep 0.1; done
 export LD_PRELOAD="$stubs/obj/libmodemlines.so" FONTCONFIG_FILE="$stubs/fonts.conf" MONO_WINFORMS_XIM_STYLE=disabled
