@@ -982,6 +982,7 @@ Partial Class frmMain
         'send_num
         '
         Me.send_num.AutoSize = False
+        Me.send_num.DoubleClickEnabled = True
         Me.send_num.Font = New System.Drawing.Font("Times New Roman", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.send_num.Margin = New System.Windows.Forms.Padding(10, 3, 0, 2)
         Me.send_num.Name = "send_num"
@@ -991,6 +992,7 @@ Partial Class frmMain
         'recv_num
         '
         Me.recv_num.AutoSize = False
+        Me.recv_num.DoubleClickEnabled = True
         Me.recv_num.Font = New System.Drawing.Font("Times New Roman", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.recv_num.Name = "recv_num"
         Me.recv_num.Size = New System.Drawing.Size(134, 17)

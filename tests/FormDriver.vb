@@ -34,6 +34,14 @@ Module FormDriver
         target.GetType().GetMethod(onEvent, Hidden, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
     End Sub
 
+    ''' <summary>Double-clicks a status strip item through the strip's own mouse handling.</summary>
+    Public Sub DoubleClick(item As ToolStripItem)
+        Dim at As Point = item.Bounds.Location + New Size(item.Bounds.Width \ 2, item.Bounds.Height \ 2)
+        Raise(item.Owner, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, at.X, at.Y, 0))
+        Raise(item.Owner, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 2, at.X, at.Y, 0))
+        Raise(item.Owner, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 2, at.X, at.Y, 0))
+    End Sub
+
     ''' <summary>Runs action, closing the message box it opens; returns its text, Nothing if none.</summary>
     Public Function MessageOf(action As Action) As String
         Dim text As String = Nothing
