@@ -74,10 +74,10 @@ Public Class frmMain
                     Dim bytetemp2(1) As Byte
                     bytetemp2 = System.Text.Encoding.Unicode.GetBytes(k)
 
-                    ' This tests the low byte of the little-endian UTF-16 code unit. Above &H80,
-                    ' both bytes are copied, low byte first, taking two output slots; otherwise
-                    ' one byte is written from the character code.
-                    If bytetemp2(0) > &H80 Then
+                    ' A character whose code is above &H80 is copied as both bytes of its
+                    ' little-endian UTF-16 code unit, low byte first, taking two output slots;
+                    ' otherwise one byte is written from the character code.
+                    If AscW(k) > &H80 Then
                         J(a) = bytetemp2(0)
                         J(a + 1) = bytetemp2(1)
                         m += 1
@@ -95,7 +95,7 @@ Public Class frmMain
                 Dim bytetemp2(1) As Byte
                 bytetemp2 = System.Text.Encoding.Unicode.GetBytes(k)
 
-                If bytetemp2(0) > &H80 Then
+                If AscW(k) > &H80 Then
                     J(a) = bytetemp2(0)
                     J(a + 1) = bytetemp2(1)
                     m += 1

@@ -110,14 +110,17 @@ Public Class FrmMainTests
         Assert.True(form.cbobaud.Enabled)
     End Sub
 
-    <Fact>
-    Public Sub Send_WritesTheSendBoxCountsTxAndKeepsIt()
+    <Theory>
+    <InlineData("hello", "68-65-6C-6C-6F")>
+    <InlineData("A中", "41-2D-4E")>
+    Public Sub Send_WritesTheSendBoxCountsTxAndKeepsIt(text As String, bytesSent As String)
         StartOpen()
-        form.textsend.Text = "hello"
-        form.btnsend.PerformClick()
-        Assert.Equal("hello", ReceivedText(device, 5))
-        Assert.Equal("Tx: 5", form.send_num.Text)
-        Assert.Equal("hello", settings.S19)
+        form.textsend.Text = text
+        Assert.Null(MessageOf(AddressOf form.btnsend.PerformClick))
+        Dim count As Integer = bytesSent.Split("-"c).Length
+        Assert.Equal(bytesSent, BitConverter.ToString(Received(device, count)))
+        Assert.Equal("Tx: " & count, form.send_num.Text)
+        Assert.Equal(text, settings.S19)
     End Sub
 
     <Fact>
