@@ -368,11 +368,13 @@ Public Class frmMain
                 ' Data is still read from the port while display is paused, so it is dropped
                 ' rather than left in the buffer.
                 If Not Checkshow.Checked Then ShowText(textrevieve, str)
+                recvnum += len
+                recv_num.Text = "Rx: " & recvnum
             Else
                 str = Me.COM.ReadExisting()
                 If Checkshow.CheckState = CheckState.Unchecked Then ShowText(textrevieve, str)
-                ' Rx counts the characters returned by ReadExisting; the hex branch above does not
-                ' add to it.
+                ' Rx counts the characters returned by ReadExisting, as the hex branch above counts
+                ' the bytes it read.
                 recvnum += str.Length
                 recv_num.Text = "Rx: " & recvnum
             End If

@@ -201,6 +201,7 @@ Public Class FrmMainTests
         device.Write({&H41, &HD, &HFF}, 0, 3)
         Deliver(form, 3)
         Assert.Equal("41 D FF ", form.textrevieve.Text)
+        Assert.Equal("Rx: 3", form.recv_num.Text)
         form.chkhex.Checked = False
         form.textrevieve.Text = ""
         form.Checkshow.Checked = True
@@ -208,7 +209,7 @@ Public Class FrmMainTests
         Deliver(form, 3)
         Assert.Equal("", form.textrevieve.Text)
         Assert.Equal(0, form.COM.BytesToRead)
-        Assert.Equal("Rx: 3", form.recv_num.Text)
+        Assert.Equal("Rx: 6", form.recv_num.Text)
     End Sub
 
     <Fact>
