@@ -116,7 +116,7 @@ Public Class FrmMainTests
     Public Sub Send_WritesTheSendBoxCountsTxAndKeepsIt(text As String, bytesSent As String)
         StartOpen()
         form.textsend.Text = text
-        Assert.Null(MessageOf(AddressOf form.btnsend.PerformClick))
+        Assert.Null(MessageOf(Sub() form.btnsend.PerformClick()))
         Dim count As Integer = bytesSent.Split("-"c).Length
         Assert.Equal(bytesSent, BitConverter.ToString(Received(device, count)))
         Assert.Equal("Tx: " & count, form.send_num.Text)
