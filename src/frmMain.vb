@@ -13,7 +13,8 @@ Public Class frmMain
 
     ''' <summary>
     ''' Appends text to a RichTextBox from any thread. Off the UI thread it re-calls itself through
-    ''' Invoke, which blocks the caller until the UI thread has appended the text.
+    ''' BeginInvoke, which returns at once, so the port's receive handler never waits for the UI
+    ''' thread while that thread waits in closing the port for the handler to end.
     ''' </summary>
     Private Sub ShowText(txtbox As RichTextBox, txt As String)
         'InvokeRequired required compares the thread ID of the
@@ -21,7 +22,7 @@ Public Class frmMain
         'If these threads are different, it returns true.
         If txtbox.InvokeRequired Then
             Dim d As New ShowTextCallback(AddressOf ShowText)
-            Me.Invoke(d, New Object() {txtbox, txt})
+            Me.BeginInvoke(d, New Object() {txtbox, txt})
         Else
             txtbox.ScrollToCaret()
             txtbox.AppendText(txt)

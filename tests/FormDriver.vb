@@ -65,14 +65,17 @@ Module FormDriver
     ''' <summary>
     ''' Once count bytes wait at the form's port, raises its DataReceived on a worker thread, as
     ''' .NET Framework does and Mono does not, and handles messages until the handler returns.
+    ''' With windowWaits, the form's thread first waits for the handler, as closing the port does.
     ''' </summary>
-    Public Sub Deliver(form As GarteNex.frmMain, count As Integer)
+    Public Sub Deliver(form As GarteNex.frmMain, count As Integer, Optional windowWaits As Boolean = False)
         Assert.True(WaitFor(Function() form.COM.BytesToRead >= count))
         Dim e As Object = Activator.CreateInstance(GetType(SerialDataReceivedEventArgs), Hidden, Nothing, {SerialData.Chars}, Nothing)
         Dim raiser As MethodInfo = GetType(SerialPort).GetMethod("OnDataReceived", Hidden, Nothing, {e.GetType()}, Nothing)
         Dim worker As New Thread(Sub() raiser.Invoke(form.COM, {e}))
         worker.Start()
+        If windowWaits Then Assert.True(worker.Join(3000))
         Assert.True(WaitFor(Function() Not worker.IsAlive))
+        Application.DoEvents()
     End Sub
 
     ''' <summary>The bytes that reach the device's end, once there are count of them.</summary>

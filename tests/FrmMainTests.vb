@@ -195,6 +195,14 @@ Public Class FrmMainTests
     End Sub
 
     <Fact>
+    Public Sub Receive_WhileTheWindowWaitsForTheHandler_ReturnsAndShowsTheTextAfter()
+        StartOpen()
+        device.Write("hi")
+        Deliver(form, 2, windowWaits:=True)
+        Assert.Equal("hi", form.textrevieve.Text)
+    End Sub
+
+    <Fact>
     Public Sub Receive_InHexShowsUppercaseHexAndWhilePausedShowsNothing()
         StartOpen()
         form.chkhex.Checked = True
