@@ -431,9 +431,11 @@ Public Class frmMain
             len = str.Length
             If len > 0 Then
 
-                For i = 0 To len - 1
-                    ' Asc uses the system ANSI code page; for example, "A" becomes "41 ".
-                    str1 &= Asc(str.Substring(i, 1)).ToString("X") & " "
+                bytearr = System.Text.Encoding.Default.GetBytes(str)
+                For i = 0 To bytearr.Length - 1
+                    ' Writes each byte of the text in the system ANSI code page, which the branch
+                    ' below decodes; for example, "A" becomes "41 ".
+                    str1 &= bytearr(i).ToString("X") & " "
                 Next
                 textrevieve.Text = str1
             End If
@@ -442,9 +444,10 @@ Public Class frmMain
             str = textrevieve.Text
             len = str.Length
             If len > 0 Then
-                ' Each non-empty token must be a hex value from 0 to FF, as the branch above
-                ' produces; any other token makes the Byte conversion throw.
-                strarr = str.Split(" "c)
+                ' Empty tokens, such as the one after the trailing space, are dropped; each token
+                ' must be a hex value from 0 to FF, as the branch above produces, or the Byte
+                ' conversion throws.
+                strarr = str.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
                 Dim str2 As String = ""
                 ReDim bytearr(strarr.Length - 1)
 
@@ -454,7 +457,7 @@ Public Class frmMain
                     End If
 
                 Next
-                ' Decoding uses the system ANSI code page, matching Asc in the branch above.
+                ' Decoding uses the system ANSI code page, matching the branch above.
                 str2 = System.Text.Encoding.Default.GetString(bytearr)
                 textrevieve.Text = str2
 

@@ -228,6 +228,10 @@ Public Class FrmMainTests
         Assert.Equal("41 42 ", form.textrevieve.Text)
         form.chkhex.Checked = False
         Assert.Equal("AB", form.textrevieve.Text)
+        form.textrevieve.Text = "A中"
+        form.chkhex.Checked = True
+        form.chkhex.Checked = False
+        Assert.Equal("A中", form.textrevieve.Text)
     End Sub
 
     <Fact>
