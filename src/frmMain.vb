@@ -519,9 +519,10 @@ Public Class frmMain
 
     ''' <summary>
     ''' at1 to at17 all follow this pattern: button N sends attextN and, once the write succeeds,
-    ''' stores it in setting S(N-1).
+    ''' stores it in setting S(N-1). A failed write, or a bad "$" escape, shows its error instead.
     ''' </summary>
     Private Sub at1_Click(sender As Object, e As EventArgs) Handles at1.Click
+        Try
         Dim send As String
         send = Me.attext1.Text
         If send.Length > 0 Then
@@ -537,10 +538,14 @@ Public Class frmMain
         Else
             MessageBox.Show("content is null!")
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
 
     End Sub
 
     Private Sub at2_Click(sender As Object, e As EventArgs) Handles at2.Click
+        Try
         Dim send As String
         send = Me.attext2.Text
         If send.Length > 0 Then
@@ -555,10 +560,14 @@ Public Class frmMain
         Else
             MessageBox.Show("content is null!")
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
 
     End Sub
 
     Private Sub at3_Click(sender As Object, e As EventArgs) Handles at3.Click
+        Try
         Dim send As String
         send = Me.attext3.Text
         If send.Length > 0 Then
@@ -573,10 +582,14 @@ Public Class frmMain
         Else
             MessageBox.Show("content is null!")
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
 
     End Sub
 
     Private Sub at4_Click(sender As Object, e As EventArgs) Handles at4.Click
+        Try
         Dim send As String
         send = Me.attext4.Text
         If send.Length > 0 Then
@@ -591,10 +604,14 @@ Public Class frmMain
         Else
             MessageBox.Show("content is null!")
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
 
     End Sub
 
     Private Sub at5_Click(sender As Object, e As EventArgs) Handles at5.Click
+        Try
         Dim send As String
         send = Me.attext5.Text
         If send.Length > 0 Then
@@ -610,10 +627,14 @@ Public Class frmMain
         Else
             MessageBox.Show("content is null!")
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
 
     End Sub
 
     Private Sub at6_Click(sender As Object, e As EventArgs) Handles at6.Click
+        Try
         Dim send As String
         send = Me.attext6.Text
         If send.Length > 0 Then
@@ -628,9 +649,13 @@ Public Class frmMain
         Else
             MessageBox.Show("content is null!")
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
 
     End Sub
     Private Sub at7_Click(sender As Object, e As EventArgs) Handles at7.Click
+        Try
         Dim send As String
         send = Me.attext7.Text
         If send.Length > 0 Then
@@ -645,10 +670,14 @@ Public Class frmMain
         Else
             MessageBox.Show("content is null!")
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
 
     End Sub
 
     Private Sub at8_Click(sender As Object, e As EventArgs) Handles at8.Click
+        Try
         Dim send As String
         send = Me.attext8.Text
         If send.Length > 0 Then
@@ -663,9 +692,13 @@ Public Class frmMain
         Else
             MessageBox.Show("content is null!")
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 
     Private Sub at9_Click(sender As Object, e As EventArgs) Handles at9.Click
+        Try
         Dim send As String
         send = Me.attext9.Text
         If send.Length > 0 Then
@@ -680,10 +713,14 @@ Public Class frmMain
         Else
             MessageBox.Show("content is null!")
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
 
     End Sub
 
     Private Sub at10_Click(sender As Object, e As EventArgs) Handles at10.Click
+        Try
         Dim send As String
         send = Me.attext10.Text
         If send.Length > 0 Then
@@ -698,9 +735,13 @@ Public Class frmMain
         Else
             MessageBox.Show("content is null!")
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 
     Private Sub at11_Click(sender As Object, e As EventArgs) Handles at11.Click
+        Try
         Dim send As String
         send = Me.attext11.Text
         If send.Length > 0 Then
@@ -715,10 +756,14 @@ Public Class frmMain
         Else
             MessageBox.Show("content is null!")
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
 
     End Sub
 
     Private Sub at12_Click(sender As Object, e As EventArgs) Handles at12.Click
+        Try
         Dim send As String
         send = Me.attext12.Text
         If send.Length > 0 Then
@@ -733,10 +778,14 @@ Public Class frmMain
         Else
             MessageBox.Show("content is null!")
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
 
     End Sub
 
     Private Sub at13_Click(sender As Object, e As EventArgs) Handles at13.Click
+        Try
         Dim send As String
         send = Me.attext13.Text
         If send.Length > 0 Then
@@ -751,9 +800,13 @@ Public Class frmMain
         Else
             MessageBox.Show("content is null!")
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 
     Private Sub at14_Click(sender As Object, e As EventArgs) Handles at14.Click
+        Try
         Dim send As String
         send = Me.attext14.Text
         If send.Length > 0 Then
@@ -768,9 +821,13 @@ Public Class frmMain
         Else
             MessageBox.Show("content is null!")
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 
     Private Sub at15_Click(sender As Object, e As EventArgs) Handles at15.Click
+        Try
         Dim send As String
         send = Me.attext15.Text
         If send.Length > 0 Then
@@ -785,9 +842,13 @@ Public Class frmMain
         Else
             MessageBox.Show("content is null!")
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 
     Private Sub at16_Click(sender As Object, e As EventArgs) Handles at16.Click
+        Try
         Dim send As String
         send = Me.attext16.Text
         If send.Length > 0 Then
@@ -803,9 +864,13 @@ Public Class frmMain
         Else
             MessageBox.Show("content is null!")
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 
     Private Sub at17_Click(sender As Object, e As EventArgs) Handles at17.Click
+        Try
         Dim send As String
         send = Me.attext17.Text
         If send.Length > 0 Then
@@ -820,6 +885,9 @@ Public Class frmMain
         Else
             MessageBox.Show("content is null!")
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 
     Private Sub clearsend_Click(sender As Object, e As EventArgs) Handles clearsend.Click

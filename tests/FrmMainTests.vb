@@ -298,6 +298,18 @@ Public Class FrmMainTests
     End Sub
 
     <Fact>
+    Public Sub AtButtons_OnAPortAnErrorClosed_ShowTheError()
+        StartOpen()
+        ShowAtPanel()
+        form.CheckCR_LF.Checked = True
+        form.combats.Text = "$G1"
+        Assert.NotNull(MessageOf(Sub() form.ats.PerformClick()))
+        Assert.False(form.COM.IsOpen)
+        form.attext1.Text = "AT"
+        Assert.Equal("Specified port is not open.", MessageOf(Sub() form.at1.PerformClick()))
+    End Sub
+
+    <Fact>
     Public Sub AtCombo_SendsAndSavesCommandsOnce()
         StartOpen()
         ShowAtPanel()
