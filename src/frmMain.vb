@@ -168,7 +168,7 @@ Public Class frmMain
         attext17.Text = My.Settings.S16
         textsend.Text = My.Settings.S19
         combats.Text = My.Settings.S20
-        tsslDate.Text = VB.Now.ToString("yyyy-MM-dd hh:mm:ss")
+        tsslDate.Text = VB.Now.ToString("yyyy-MM-dd HH:mm:ss")
         send_num.Text = "Tx: " & 0
         recv_num.Text = "Rx: " & 0
 
@@ -975,7 +975,7 @@ Public Class frmMain
     End Sub
 
     Private Sub tmrTime_Tick(sender As Object, e As EventArgs) Handles tmrTime.Tick
-        tsslDate.Text = VB.Now.ToString("yyyy-MM-dd hh:mm:ss")
+        tsslDate.Text = VB.Now.ToString("yyyy-MM-dd HH:mm:ss")
     End Sub
 
     ''' <summary>
