@@ -1042,7 +1042,6 @@ Public Class frmMain
         If (COM.IsOpen) Then
             Dim temp() As Byte
             ReDim temp(1)
-            temp(0) = Asc(e.KeyChar)
 
             If e.KeyChar = vbCr Then 'CRLF  
                 temp(0) = &HD
@@ -1051,7 +1050,9 @@ Public Class frmMain
                 COM.Write(temp, 0, 2)
 
             Else
-                COM.Write(temp, 0, 1)
+                ' The key's bytes in the system ANSI code page (several for a double-byte key).
+                temp = System.Text.Encoding.Default.GetBytes(e.KeyChar)
+                COM.Write(temp, 0, temp.Length)
 
             End If
 

@@ -248,6 +248,8 @@ Public Class FrmMainTests
         Raise(form.textrevieve, "OnKeyPress", New KeyPressEventArgs("a"c))
         Raise(form.textrevieve, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
         Assert.Equal("a" & vbCrLf, ReceivedText(device, 3))
+        Raise(form.textrevieve, "OnKeyPress", New KeyPressEventArgs("中"c))
+        Assert.Equal(New Byte() {&HE4, &HB8, &HAD}, Received(device, 3))
     End Sub
 
     <Fact>
