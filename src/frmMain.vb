@@ -419,7 +419,7 @@ Public Class frmMain
 
     End Sub
 
-    Private Sub chk_CheckedChanged(sender As Object, e As EventArgs) Handles chkhex.CheckedChanged
+    Private Sub chkhex_CheckedChanged(sender As Object, e As EventArgs) Handles chkhex.CheckedChanged
         Dim str As String
         Dim len As Integer
         Dim str1 As String = ""
