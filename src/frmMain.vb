@@ -183,18 +183,18 @@ Public Class frmMain
         Dim ATstrtemp As String
         ATstrtemp = My.Settings.S21
 
-        Dim stzz() As String
+        Dim atcmds() As String
         ' S21 holds commands that each end in "$", so the last element after Split is empty and
         ' the loop stops before it. Commands already in the list are skipped, so reloading never
         ' duplicates the built-in entries.
-        stzz = ATstrtemp.Split(New [Char]() {"$"c})
-        If stzz.Length > 2 Then
-            For i = 0 To stzz.Length - 2
+        atcmds = ATstrtemp.Split(New [Char]() {"$"c})
+        If atcmds.Length > 2 Then
+            For i = 0 To atcmds.Length - 2
                 '不添加重复项
-                If combats.Items.Contains(stzz(i)) Then
+                If combats.Items.Contains(atcmds(i)) Then
                     Continue For
                 Else
-                    combats.Items.Add(stzz(i))
+                    combats.Items.Add(atcmds(i))
                 End If
             Next
         End If
@@ -495,16 +495,16 @@ Public Class frmMain
         End Try
     End Sub
     Private Sub Btnsaveat_Click(sender As Object, e As EventArgs) Handles Btnsaveat.Click
-        Dim satr As String
-        satr = Me.combats.Text
-        If satr.Length > 0 Then
-            If combats.Items.Contains(satr) Then
+        Dim atcmd As String
+        atcmd = Me.combats.Text
+        If atcmd.Length > 0 Then
+            If combats.Items.Contains(atcmd) Then
                 MessageBox.Show("AT Command is existed!")
             Else
-                combats.Items.Add(satr)
+                combats.Items.Add(atcmd)
                 ' "$" is the separator in S21, so a command containing "$" comes back as several
                 ' entries on the next load.
-                stratc += satr + "$"
+                stratc += atcmd + "$"
                 System.Diagnostics.Debug.Print(stratc)
                 MessageBox.Show("save succeed!")
                 My.Settings.S21 = stratc
