@@ -5,4 +5,5 @@ set -e
 cd "$(dirname "$0")/.."
 dotnet build tests/GarteNex.Tests.vbproj -nologo -v q
 . stubs/serial-env.sh
-xvfb-run -a -s "-screen 0 1024x768x24" dotnet test tests/GarteNex.Tests.vbproj --no-build -nologo "$@"
+# -noreset: the test host connects twice; a reset between them would drop the second connection.
+xvfb-run -a -s "-screen 0 1024x768x24 -noreset" dotnet test tests/GarteNex.Tests.vbproj --no-build -nologo "$@"
